@@ -24,6 +24,7 @@ Public Class Form1
         ' and the culture-aware name checks behave the same on every machine.
         System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US", False)
         System.Threading.Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo("en-US", False)
+        Application.Run(Form1)
     End Sub
 #End Region
 
