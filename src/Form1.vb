@@ -415,7 +415,7 @@ Public Class Form1
         fname = count.ToString().PadLeft(6, "0")
         ' Zero padding to six digits turns count 42 into "000042". Names then sort in creation
         ' order and stay 11 characters long, as isThumb expects.
-        pathnm = dir & "\" & thumbnailName & fname & ".jpg"
+        pathnm = Path.Combine(dir, thumbnailName & fname & ".jpg")
 
         bmp = New Bitmap(filename)
         thmb = New Bitmap(thumbSize.X, thumbSize.Y)

@@ -69,7 +69,7 @@ Friend Module FormDriver
     End Function
 
     ''' <summary>Writes the catalog of the last search and gives its HTML.</summary>
-    Function Html(f As Form1) As String
+    Function CatalogHtml(f As Form1) As String
         Return File.ReadAllText(CStr(Invoke(f, "CreateHtmlDoc", Field(f, "gFileCol"))))
     End Function
 
