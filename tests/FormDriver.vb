@@ -73,6 +73,27 @@ Friend Module FormDriver
         Return File.ReadAllText(CStr(Invoke(f, "CreateHtmlDoc", Field(f, "gFileCol"))))
     End Function
 
+    ''' <summary>Runs action while a timer closes each message box it opens; gives how many it closed.</summary>
+    Function BoxesClosed(action As Action) As Integer
+        Dim closed As Integer = 0
+        Using answer As New Timer With {.Interval = 200}
+            AddHandler answer.Tick,
+                Sub()
+                    For Each box As Form In Application.OpenForms.OfType(Of Form)().Where(Function(o) Not TypeOf o Is Form1).ToList()
+                        box.Close()
+                        closed += 1
+                    Next
+                End Sub
+            answer.Start()
+            action()
+        End Using
+        Return closed
+    End Function
+
+    Function Sorted(names As IEnumerable(Of String)) As String()
+        Return names.OrderBy(Function(n) n, StringComparer.Ordinal).ToArray()
+    End Function
+
     Function Cells(html As String) As Integer
         Return Regex.Matches(html, "<TD CLASS=").Count
     End Function

@@ -19,7 +19,7 @@ Public Class ThumbnailTests
             Dim cells As String() = Split(CatalogHtml(f), "<TD CLASS=")
 
             Assert.Equal({"cat.html", "thumb000000.jpg", "thumb000001.jpg", "thumb000002.jpg", "thumb12.jpg"},
-                         Directory.GetFiles(out).Select(Function(p) Path.GetFileName(p)).OrderBy(Function(n) n, StringComparer.Ordinal))
+                         Sorted(Directory.GetFiles(out).Select(Function(p) Path.GetFileName(p))))
             Dim order As String() = {"a.png", "b.png", "c.png"}
             For k As Integer = 0 To 2
                 Using thumb As New Bitmap(Path.Combine(out, "thumb00000" & k & ".jpg"))
