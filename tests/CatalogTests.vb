@@ -17,7 +17,7 @@ Public Class CatalogTests
             Dim html As String = CatalogHtml(f)
             Assert.Contains("<FONT SIZE=7>my pics</FONT>", html)
             ' Small Square: four cells a row, and the LITE build writes two rows only.
-            Assert.Equal(8, Cells(html))
+            Assert.Equal(8, Split(html, "<TD CLASS=").Length - 1)
             Assert.Equal(2, Split(html, "<TR>").Length - 1)
             Assert.Matches("<TR>\s*(<TD[\s\S]*?</TD>\s*){4}</TR>\s*<TR>\s*(<TD[\s\S]*?</TD>\s*){4}</TR>\s*</TABLE>", html)
             For Each name As String In found.Take(8)

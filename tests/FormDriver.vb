@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports System.Text.RegularExpressions
 
 ' Forms on Mono share one display connection: the tests run one at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -92,9 +91,5 @@ Friend Module FormDriver
 
     Function Sorted(names As IEnumerable(Of String)) As String()
         Return names.OrderBy(Function(n) n, StringComparer.Ordinal).ToArray()
-    End Function
-
-    Function Cells(html As String) As Integer
-        Return Regex.Matches(html, "<TD CLASS=").Count
     End Function
 End Module
