@@ -379,10 +379,10 @@ Public Class Form1
         If FileName_StartsWith("thumb", fname) = True Then
             tmp = True
         End If
-        ' The base name must be exactly 11 characters: "thumb" plus the six-digit index
-        ' CreateThumbnail writes. The prefix check ignores case. Any other 11-character base name
-        ' that starts with "thumb" also matches, and DeleteThumbs removes it.
-        If fname.Count <> 11 Then
+        ' The base name must be exactly "thumb" plus the six-digit index CreateThumbnail writes,
+        ' so DeleteThumbs leaves other names that start with "thumb" alone. The prefix check
+        ' ignores case.
+        If fname.Count <> 11 OrElse Not fname.Substring(5) Like "######" Then
             tmp = False
         End If
 

@@ -13,12 +13,13 @@ Public Class ThumbnailTests
         Dim out As String = NewFolder()
         File.WriteAllText(Path.Combine(out, "thumb000009.jpg"), "stale")
         File.WriteAllText(Path.Combine(out, "thumb12.jpg"), "kept")
+        File.WriteAllText(Path.Combine(out, "thumbnail01.jpg"), "kept")
 
         Using f As Form1 = Check(Check(NewForm(), "radName"), "chk_ThumbsAutoCreate")
             Search(f, src, Path.Combine(out, "cat.html"))
             Dim cells As String() = Split(CatalogHtml(f), "<TD CLASS=")
 
-            Assert.Equal({"cat.html", "thumb000000.jpg", "thumb000001.jpg", "thumb000002.jpg", "thumb12.jpg"},
+            Assert.Equal({"cat.html", "thumb000000.jpg", "thumb000001.jpg", "thumb000002.jpg", "thumb12.jpg", "thumbnail01.jpg"},
                          Sorted(Directory.GetFiles(out).Select(Function(p) Path.GetFileName(p))))
             Dim order As String() = {"a.png", "b.png", "c.png"}
             For k As Integer = 0 To 2
