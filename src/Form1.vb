@@ -761,7 +761,10 @@ Public Class Form1
             Me.Update()
             Application.DoEvents()
 
-            If FileParameterMatch(GetFilename(filen)) = True Then
+            ' With auto thumbnails, an earlier run's thumbnails beside the catalog are not content:
+            ' CreateThumbnails deletes or rewrites them before it reads its sources.
+            If FileParameterMatch(GetFilename(filen)) = True And Not (autoThumb And isThumb(GetFilename(filen)) And _
+                String.Compare(Path.GetDirectoryName(Path.GetFullPath(filen)), Path.GetDirectoryName(Path.GetFullPath(chosenSaveFile)), True) = 0) Then
                 fInfo = My.Computer.FileSystem.GetFileInfo(filen)
                 If noDupes = True Then
                     If NotDuplicate(fInfo) = True Then

@@ -32,6 +32,11 @@ Public Class ThumbnailTests
                 Assert.Contains(order(k) & "'", cells(k + 1))
                 Assert.Contains("thumb00000" & k & ".jpg", cells(k + 1))
             Next
+
+            ' A catalog inside the scanned folder: the next run skips the thumbnails of the last.
+            Dim inside As String = Path.Combine(src, "cat.html")
+            Search(f, src, inside)
+            Assert.Equal(order, Search(f, src, inside))
         End Using
     End Sub
 End Class
