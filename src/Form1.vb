@@ -489,6 +489,14 @@ Public Class Form1
     Private Function GetFileCount(ByVal dir As String)
         Dim tmp As Integer = 0
 
+        ' A folder that can't be read counts as empty; SearchThrough skips it the same way.
+        Try
+            My.Computer.FileSystem.GetDirectories(dir)
+        Catch ex As UnauthorizedAccessException
+            GetFileCount = 0
+            Exit Function
+        End Try
+
         'Get all Files in current directory
         'Increment file count
         For Each fname As String In My.Computer.FileSystem.GetFiles(dir)
@@ -752,6 +760,13 @@ Public Class Form1
         Dim fInfo As FileInfo
         Dim filen As String
         Dim dirn As String
+
+        ' A folder that can't be read is skipped, as GetFileCount skips it.
+        Try
+            My.Computer.FileSystem.GetDirectories(dir)
+        Catch ex As UnauthorizedAccessException
+            Exit Sub
+        End Try
 
         'Search for valid files
         For Each filen In My.Computer.FileSystem.GetFiles(dir)
