@@ -991,27 +991,27 @@ Public Class Form1
         writeHtml.WriteLine("<CENTER>")                             'FOR A CENTERED TITLE/IMAGE
         If IncludeViewImage = True Then
             writeHtml.WriteLine("<BR>")
-            writeHtml.WriteLine("<A HREF='file:///" & fInfo.FullName & "' TARGET='_blank'><FONT COLOR='BLACK'><B>View Image</FONT></B></A>")
+            writeHtml.WriteLine("<A HREF='file:///" & Net.WebUtility.HtmlEncode(fInfo.FullName) & "' TARGET='_blank'><FONT COLOR='BLACK'><B>View Image</FONT></B></A>")
             writeHtml.WriteLine("<BR>")
             writeHtml.WriteLine("<BR>")
-            writeHtml.WriteLine("<IMG SRC='file:///" & fInfo.FullName & "' WIDTH='" & imageSizes.X.ToString & "' HEIGHT='" & imageSizes.Y.ToString & "'>")
+            writeHtml.WriteLine("<IMG SRC='file:///" & Net.WebUtility.HtmlEncode(fInfo.FullName) & "' WIDTH='" & imageSizes.X.ToString & "' HEIGHT='" & imageSizes.Y.ToString & "'>")
             writeHtml.WriteLine("<BR>")
         Else
             writeHtml.WriteLine("<BR>")
-            writeHtml.WriteLine("<A HREF='file:///" & fInfo.FullName & "' TARGET='_blank'>")
-            writeHtml.WriteLine("<IMG SRC='file:///" & fInfo.FullName & "' WIDTH='" & imageSizes.X.ToString & "' HEIGHT='" & imageSizes.Y.ToString & "'>")
+            writeHtml.WriteLine("<A HREF='file:///" & Net.WebUtility.HtmlEncode(fInfo.FullName) & "' TARGET='_blank'>")
+            writeHtml.WriteLine("<IMG SRC='file:///" & Net.WebUtility.HtmlEncode(fInfo.FullName) & "' WIDTH='" & imageSizes.X.ToString & "' HEIGHT='" & imageSizes.Y.ToString & "'>")
             writeHtml.WriteLine("</A>")
             writeHtml.WriteLine("<BR>")
         End If
         If IncludeOpenFolder = True Then
             writeHtml.WriteLine("<BR>")
-            writeHtml.WriteLine("<A HREF='file:///" & fInfo.DirectoryName & "'><FONT COLOR='BLACK'><B>Open Folder</B></FONT></A>")
+            writeHtml.WriteLine("<A HREF='file:///" & Net.WebUtility.HtmlEncode(fInfo.DirectoryName) & "'><FONT COLOR='BLACK'><B>Open Folder</B></FONT></A>")
             writeHtml.WriteLine("<BR>")
         End If
 
         If IncludeFilenames = True Then
             writeHtml.WriteLine("<BR>")
-            tmptitle = "<B><FONT SIZE='5'>" & currEntry & "</FONT></B>"
+            tmptitle = "<B><FONT SIZE='5'>" & Net.WebUtility.HtmlEncode(currEntry) & "</FONT></B>"
             writeHtml.WriteLine(tmptitle)
             writeHtml.WriteLine("<BR>")
         End If
@@ -1050,28 +1050,28 @@ Public Class Form1
         writeHtml.WriteLine("<CENTER>")                             'FOR A CENTERED TITLE/IMAGE
         If IncludeViewImage = True Then
             writeHtml.WriteLine("<BR>")
-            writeHtml.WriteLine("<A HREF='file:///" & fInfo.FullName & "' TARGET='_blank'><FONT COLOR='BLACK'><B>View Image</FONT></B></A>")
+            writeHtml.WriteLine("<A HREF='file:///" & Net.WebUtility.HtmlEncode(fInfo.FullName) & "' TARGET='_blank'><FONT COLOR='BLACK'><B>View Image</FONT></B></A>")
             writeHtml.WriteLine("<BR>")
             writeHtml.WriteLine("<BR>")
             ' The cell shows the thumbnail, but View Image still opens the original.
-            writeHtml.WriteLine("<IMG SRC='file:///" & tmpimage & "' WIDTH='" & imageSizes.X.ToString & "' HEIGHT='" & imageSizes.Y.ToString & "'>")
+            writeHtml.WriteLine("<IMG SRC='file:///" & Net.WebUtility.HtmlEncode(tmpimage) & "' WIDTH='" & imageSizes.X.ToString & "' HEIGHT='" & imageSizes.Y.ToString & "'>")
             writeHtml.WriteLine("<BR>")
         Else
             writeHtml.WriteLine("<BR>")
-            writeHtml.WriteLine("<A HREF='file:///" & fInfo.FullName & "' TARGET='_blank'>")
-            writeHtml.WriteLine("<IMG SRC='file:///" & tmpimage & "' WIDTH='" & imageSizes.X.ToString & "' HEIGHT='" & imageSizes.Y.ToString & "'>")
+            writeHtml.WriteLine("<A HREF='file:///" & Net.WebUtility.HtmlEncode(fInfo.FullName) & "' TARGET='_blank'>")
+            writeHtml.WriteLine("<IMG SRC='file:///" & Net.WebUtility.HtmlEncode(tmpimage) & "' WIDTH='" & imageSizes.X.ToString & "' HEIGHT='" & imageSizes.Y.ToString & "'>")
             writeHtml.WriteLine("</A>")
             writeHtml.WriteLine("<BR>")
         End If
         If IncludeOpenFolder = True Then
             writeHtml.WriteLine("<BR>")
-            writeHtml.WriteLine("<A HREF='file:///" & fInfo.DirectoryName & "'><FONT COLOR='BLACK'><B>Open Folder</B></FONT></A>")
+            writeHtml.WriteLine("<A HREF='file:///" & Net.WebUtility.HtmlEncode(fInfo.DirectoryName) & "'><FONT COLOR='BLACK'><B>Open Folder</B></FONT></A>")
             writeHtml.WriteLine("<BR>")
         End If
 
         If IncludeFilenames = True Then
             writeHtml.WriteLine("<BR>")
-            tmptitle = "<B><FONT SIZE='5'>" & currEntry & "</FONT></B>"
+            tmptitle = "<B><FONT SIZE='5'>" & Net.WebUtility.HtmlEncode(currEntry) & "</FONT></B>"
             writeHtml.WriteLine(tmptitle)
             writeHtml.WriteLine("<BR>")
         End If

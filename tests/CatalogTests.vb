@@ -26,6 +26,15 @@ Public Class CatalogTests
 
             Control(Of TextBox)(f, "txtCatalogTitle").Text = "Holiday"
             Assert.Contains("<FONT SIZE=7>Holiday</FONT>", CatalogHtml(f))
+
+            ' An apostrophe in a name stays inside the quoted attributes.
+            Dim quoted As String = NewFolder()
+            Images(quoted, "bob's_cat.png")
+            Search(f, quoted)
+            html = CatalogHtml(f)
+            Assert.Contains("/bob&#39;s_cat.png' TARGET=", html)
+            Assert.Contains("<FONT SIZE='5'>bob&#39;s cat</FONT>", html)
+            Assert.DoesNotContain("bob's", html)
         End Using
     End Sub
 
