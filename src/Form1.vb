@@ -430,6 +430,10 @@ Public Class Form1
 
         'Save thumbnail
         thmb.Save(pathnm, System.Drawing.Imaging.ImageFormat.Jpeg)
+        ' Releases the source file and the GDI+ memory before the next thumbnail.
+        g.Dispose()
+        thmb.Dispose()
+        bmp.Dispose()
     End Sub
 
     Private Sub CreateThumbnails(ByRef files As Collection)
