@@ -827,7 +827,7 @@ Public Class Form1
     Private Sub RemoveExt(ByRef entry As String)
         Dim stripExt As String = String.Empty
         Dim ln As Integer = entry.Length
-        Dim idx As Integer = 1              'Index in case of no file extension
+        Dim idx As Integer = ln             'Whole name in case of no file extension
         Dim chr As String
 
         'Find the last period in the name
