@@ -1166,7 +1166,10 @@ Public Class Form1
 #Region "Event Handling Code"
     Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
         Search()
-        View_Search_Results()
+        ' A search stopped for a missing folder has no new results to write.
+        If CheckForValidDirectory(txtStartDirectory.Text) = True Then
+            View_Search_Results()
+        End If
     End Sub
 
     Private Sub View_Search_Results()
