@@ -475,6 +475,7 @@ Public Class Form1
         panExt.Enabled = True
         panFilter.Enabled = True
         btnSelectDirectory.Enabled = True
+        btnSearch.Enabled = True
     End Sub
 
     Private Sub DisableControls()
@@ -483,6 +484,7 @@ Public Class Form1
         panExt.Enabled = False
         panFilter.Enabled = False
         btnSelectDirectory.Enabled = False
+        btnSearch.Enabled = False
 
     End Sub
 
@@ -694,8 +696,8 @@ Public Class Form1
         gFileCol.Clear()
         If CheckForValidDirectory(trgt) = True Then
             totalFiles = GetFileCount(trgt)
-            ' The panels stay disabled while SearchThrough pumps messages and the sort runs, so
-            ' filter, type and sort settings can't change mid-search.
+            ' The panels and Create Catalog stay disabled while SearchThrough pumps messages and the
+            ' sort runs, so filter, type and sort settings can't change and no second search starts.
             DisableControls()
             SearchThrough(trgt)
 
