@@ -541,7 +541,6 @@ Public Class Form1
         Dim icnt As Integer = 0
         Dim eindex As Integer = 0
         Dim flg As Boolean = False
-        Dim dte As System.DateTime = System.DateTime.Now
         ' This is a selection sort. Each pass picks the oldest or newest file not yet taken,
         ' records its position in catchCol and appends it to sortCol. A pass that finds nothing
         ' untaken ends the loop, so an empty list sorts to empty after one pass. Each pick scans
@@ -1090,7 +1089,6 @@ Public Class Form1
     Private Function CreateHtmlDoc(ByRef files As Collection)
         'Creates/Exports an HTML doc from files, returns the saved HTML filename
         Dim pname As String = chosenSaveFile
-        Dim tmp As String = String.Empty
         ' StreamWriter replaces any existing file at this path.
         Dim writeHtml As StreamWriter = New StreamWriter(pname)
         Dim count As Integer = 0
