@@ -1,6 +1,4 @@
 Imports System.IO
-Imports System.Runtime.InteropServices
-Imports System.ComponentModel
 
 Public Class Form1
 
