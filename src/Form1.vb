@@ -374,7 +374,7 @@ Public Class Form1
         RemoveExt(fname)
 
         'fname begins with "thumb" and is 11 characters long
-        If FileName_StartsWith("thumb", fname) = True Then
+        If FileName_StartsWith(thumbnailName, fname) = True Then
             tmp = True
         End If
         ' The base name must be exactly "thumb" plus the six-digit index CreateThumbnail writes,
