@@ -178,33 +178,33 @@ Public Class Form1
 #End Region
 
 #Region "Extension Checking Functions"
-    Private Function BmpExt(ByVal index As String)
-        BmpExt = index.EndsWith(".bmp", True, Globalization.CultureInfo.CurrentCulture)
+    Private Function BmpExt(ByVal fname As String)
+        BmpExt = fname.EndsWith(".bmp", True, Globalization.CultureInfo.CurrentCulture)
     End Function
 
-    Private Function GifExt(ByVal index As String)
-        GifExt = index.EndsWith(".gif", True, Globalization.CultureInfo.CurrentCulture)
+    Private Function GifExt(ByVal fname As String)
+        GifExt = fname.EndsWith(".gif", True, Globalization.CultureInfo.CurrentCulture)
     End Function
 
-    Private Function JpgExt(ByVal index As String)
+    Private Function JpgExt(ByVal fname As String)
         Dim tmp As Boolean = False
-        If index.EndsWith(".jpg", True, Globalization.CultureInfo.CurrentCulture) = True Then
+        If fname.EndsWith(".jpg", True, Globalization.CultureInfo.CurrentCulture) = True Then
             tmp = True
-        ElseIf index.EndsWith(".jpeg", True, Globalization.CultureInfo.CurrentCulture) = True Then
+        ElseIf fname.EndsWith(".jpeg", True, Globalization.CultureInfo.CurrentCulture) = True Then
             tmp = True
         End If
         JpgExt = tmp
     End Function
 
-    Private Function PngExt(ByVal index As String)
-        PngExt = index.EndsWith(".png", True, Globalization.CultureInfo.CurrentCulture)
+    Private Function PngExt(ByVal fname As String)
+        PngExt = fname.EndsWith(".png", True, Globalization.CultureInfo.CurrentCulture)
     End Function
 
-    Private Function TifExt(ByVal index As String)
+    Private Function TifExt(ByVal fname As String)
         Dim tmp As Boolean = False
-        If index.EndsWith(".tif", True, Globalization.CultureInfo.CurrentCulture) = True Then
+        If fname.EndsWith(".tif", True, Globalization.CultureInfo.CurrentCulture) = True Then
             tmp = True
-        ElseIf index.EndsWith(".tiff", True, Globalization.CultureInfo.CurrentCulture) = True Then
+        ElseIf fname.EndsWith(".tiff", True, Globalization.CultureInfo.CurrentCulture) = True Then
             tmp = True
         End If
         TifExt = tmp
@@ -271,56 +271,56 @@ Public Class Form1
         CheckForValidDirectory = Directory.Exists(dir)
     End Function
 
-    Private Function FileName_StartsWith(ByVal key As String, ByVal index As String)
+    Private Function FileName_StartsWith(ByVal key As String, ByVal fname As String)
         ' ignoreCase is True, so "IMG_" matches "img_1.jpg".
-        FileName_StartsWith = index.StartsWith(key, True, Globalization.CultureInfo.CurrentCulture)
+        FileName_StartsWith = fname.StartsWith(key, True, Globalization.CultureInfo.CurrentCulture)
     End Function
 
-    Private Function FileName_Contains(ByVal key As String, ByVal index As String)
+    Private Function FileName_Contains(ByVal key As String, ByVal fname As String)
         ' InStr returns a 1-based position, or 0 when the key is absent. Nonzero counts as True in
         ' FileParameterMatch, and lowercasing both sides makes the test case-insensitive.
-        FileName_Contains = InStr(LCase(index), LCase(key))
+        FileName_Contains = InStr(LCase(fname), LCase(key))
     End Function
 
-    Private Function FileName_Extension(ByVal index As String)
+    Private Function FileName_Extension(ByVal fname As String)
         Dim tmp As Boolean = False
         ' Matching ignores case, JPG also accepts .jpeg, and TIF also accepts .tiff. With specific
         ' types selected, a file passes if any ticked type matches.
         If cbAll.Checked = True Then        'Scenario 1:"ALL" extensions selected   
-            If BmpExt(index) = True Then
+            If BmpExt(fname) = True Then
                 tmp = True
-            ElseIf GifExt(index) = True Then
+            ElseIf GifExt(fname) = True Then
                 tmp = True
-            ElseIf JpgExt(index) = True Then
+            ElseIf JpgExt(fname) = True Then
                 tmp = True
-            ElseIf PngExt(index) = True Then
+            ElseIf PngExt(fname) = True Then
                 tmp = True
-            ElseIf TifExt(index) = True Then
+            ElseIf TifExt(fname) = True Then
                 tmp = True
             End If
         Else                                'Scenario 2:Specific extensions selected
             If cbBmp.Checked = True Then
-                If BmpExt(index) = True Then
+                If BmpExt(fname) = True Then
                     tmp = True
                 End If
             End If
             If cbJpg.Checked = True Then
-                If JpgExt(index) = True Then
+                If JpgExt(fname) = True Then
                     tmp = True
                 End If
             End If
             If cbPng.Checked = True Then
-                If PngExt(index) = True Then
+                If PngExt(fname) = True Then
                     tmp = True
                 End If
             End If
             If cbGif.Checked = True Then
-                If GifExt(index) = True Then
+                If GifExt(fname) = True Then
                     tmp = True
                 End If
             End If
             If cbTif.Checked = True Then
-                If TifExt(index) = True Then
+                If TifExt(fname) = True Then
                     tmp = True
                 End If
             End If
